@@ -101,7 +101,6 @@ Partial Class PinSend
         Me.BtnOk.AutoSize = True
         Me.BtnOk.BackColor = System.Drawing.Color.Black
         Me.BtnOk.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.BtnOk.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.BtnOk.FlatAppearance.BorderColor = System.Drawing.Color.DarkOliveGreen
         Me.BtnOk.FlatAppearance.BorderSize = 2
         Me.BtnOk.FlatAppearance.MouseOverBackColor = System.Drawing.Color.DimGray

@@ -19,6 +19,11 @@ Public Class PinSend
     End Sub
     Private Sub PinSend_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         SetColors()
+        Text = TextConversion.Translate(Text)
+        Label1.Text = TextConversion.Translate(Label1.Text)
+        Label2.Text = TextConversion.Translate(Label2.Text)
+        BtnOk.Text = TextConversion.Translate(BtnOk.Text)
+        BtnCancel.Text = TextConversion.Translate(BtnCancel.Text)
         TxtPin.Focus()
     End Sub
     Private Sub SetColors()
@@ -35,8 +40,9 @@ Public Class PinSend
     End Sub
     Private Sub BtnOk_Click(sender As Object, e As EventArgs) Handles BtnOk.Click
 
-        ' BtnOk carries DialogResult.Cancel from the designer, so without this reset every click
-        ' would close the dialog as cancelled, even a wrong PIN that should allow another try.
+        ' The dialog stays open until a reply decides its result, so a wrong PIN allows another try.
+        ' BtnOk carries no DialogResult: under Mono a button's DialogResult closes the dialog even
+        ' after this reset.
         DialogResult = DialogResult.None
 
         ' MaxLength is 4, so this accepts exactly four characters.

@@ -734,42 +734,16 @@ Public Class SettingsForm
         Close()
 
     End Sub
-    ''' <summary>
-    ''' Returns "" when the dialog is cancelled. The start folder is used only if it exists.
-    ''' </summary>
     Public Function PickFolder(Optional DefaultFolder As String = "") As String
 
-        Dim Path$ = ""
-
-        Dim DirectoryDialog_ = New FolderBrowserDialog()
-
-
-        If DefaultFolder <> "" Then
-
-            If Directory.Exists(DefaultFolder) Then
-
-                ' Set as Default
-
-                DirectoryDialog_.SelectedPath = DefaultFolder
-
-            End If
-
-        End If
-
-        If DirectoryDialog_.ShowDialog() = DialogResult.OK Then
-
-            Path = DirectoryDialog_.SelectedPath
-
-        End If
-
-        Return Path
+        Return Maintenance.PickFolderBrowserDialog(DefaultFolder)
 
     End Function
 
     Private Sub pickInputButton_Click(sender As Object, e As EventArgs) Handles pickInputButton.Click
         ' Pick IN folder
 
-        Dim PFolder As String = PickFolder(TxtIn.Text)
+        Dim PFolder As String = Maintenance.PickFolderBrowserDialog(TxtIn.Text)
 
         ' A cancelled pick keeps the current path.
         If PFolder <> "" Then
@@ -782,7 +756,7 @@ Public Class SettingsForm
     Private Sub pickOutputButton_Click(sender As Object, e As EventArgs) Handles pickOutputButton.Click
         ' Pick OUT folder
 
-        Dim PFolder As String = PickFolder(TxtOut.Text)
+        Dim PFolder As String = Maintenance.PickFolderBrowserDialog(TxtOut.Text)
 
         If PFolder <> "" Then
 

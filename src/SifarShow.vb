@@ -66,8 +66,12 @@ Public Class SifarShow
             drv(5) = Labels
             drv(6) = Opis
 
-            SifarBindingSource.EndEdit()
+            ' The new row itself is committed and the list drawn again: under Mono the binding
+            ' source's EndEdit commits only its current row, not always the new one, and the grid
+            ' shows a committed new row twice.
+            drv.EndEdit()
             SifarTableAdapter.Update(MidlDatabaseDataSet.Sifar)
+            SifarBindingSource.ResetBindings(False)
         Else
             ' Here id is a position in the binding source's current list, not the ID column.
             ' SifarAdd is shown modelessly, so a search typed meanwhile refills the table and can
@@ -381,12 +385,13 @@ Public Class SifarShow
                 drv(5) = labels
                 drv(6) = opis
 
-                SifarBindingSource.EndEdit()
+                drv.EndEdit()
                 ' Each row is saved on its own. If a later Update fails, the rows already imported
                 ' stay in the database.
                 SifarTableAdapter.Update(MidlDatabaseDataSet.Sifar)
             End If
         Next
+        SifarBindingSource.ResetBindings(False)
     End Sub
 
     Private Sub TxtSeparator_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TxtSeparator.KeyPress
