@@ -1,5 +1,3 @@
-Imports System.Configuration
-
 ''' <summary>
 ''' The program's settings, read from the appSettings of its config file (KasaMiddle.exe.config).
 ''' SettingsForm changes the colours and LanguageIndex live; SetColorsInAppConfig and SetNewLanguage

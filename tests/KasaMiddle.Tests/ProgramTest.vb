@@ -1,5 +1,3 @@
-Imports System.Configuration
-
 ''' <summary>
 ''' Each test works on a new temporary M-DB; the config file and the settings in memory are put back
 ''' afterwards.
