@@ -21,11 +21,6 @@ Public Class CatalogueTests
         Return Ui.Find(Of DataGridView)(Catalogue, "DataArtikle").Rows.Cast(Of DataGridViewRow)().Select(Function(R) R.Cells(Column).Value).ToArray()
     End Function
 
-    Private Sub SelectRow(Catalogue As SifarShow, Index As Integer)
-        Dim Grid As DataGridView = Ui.Find(Of DataGridView)(Catalogue, "DataArtikle")
-        Grid.CurrentCell = Grid.Rows(Index).Cells(1)
-    End Sub
-
     <Test>
     Public Sub NewArticleIsStoredAndListedAndAWrongPriceStoresNothing()
         Dim Catalogue As SifarShow = OpenCatalogue()

@@ -54,6 +54,12 @@ Public MustInherit Class ProgramTest
         Call New MidlDatabaseDataSetTableAdapters.SifarTableAdapter().Update(Data.Sifar)
     End Sub
 
+    ''' <summary>Selects a row of the catalogue's list, as a click on it does.</summary>
+    Protected Sub SelectRow(Catalogue As SifarShow, Index As Integer)
+        Dim Grid As DataGridView = Ui.Find(Of DataGridView)(Catalogue, "DataArtikle")
+        Grid.CurrentCell = Grid.Rows(Index).Cells(1)
+    End Sub
+
     ''' <summary>Main, opened as the program's start opens it.</summary>
     Protected Function OpenMain() As Main
         Dim Window As New Main
