@@ -14,8 +14,8 @@ Public Class SettingsForm
     Dim Db As New SQLControl
 
     ''' <summary>
-    ''' Set on every Save click, before the field checks run, so FormClosing skips the language and
-    ''' colour rollback once Save has been pressed.
+    ''' Set by a Save click whose field checks pass, so FormClosing then skips the language and
+    ''' colour rollback.
     ''' </summary>
     Dim isSaved As Boolean = False
 
@@ -31,9 +31,8 @@ Public Class SettingsForm
     Public DefaultXmlChkBox As Boolean
 
     ''' <summary>
-    ''' Snapshot of the colours and language taken when the form is constructed.
-    ''' ResetDefaultColorScheme and FormClosing restore these values, not the ones in the config
-    ''' file.
+    ''' Snapshot of the colours and language taken when the form is constructed, and again when
+    ''' Save stores them. ResetDefaultColorScheme and FormClosing restore these values.
     ''' </summary>
     Friend DefaultMainBackgrColor As Color = AppSettings.MainBackgrColor
     Friend DefaultWorkPanelColor As Color = AppSettings.WorkPanelColor
@@ -439,8 +438,8 @@ Public Class SettingsForm
     End Sub
 
     ''' <summary>
-    ''' Colours change in AppSettings immediately as a preview. FormClosing reverts them unless Save
-    ''' was pressed.
+    ''' Colours change in AppSettings immediately as a preview. FormClosing reverts them to the
+    ''' snapshot unless a Save went through.
     ''' </summary>
     Private Sub ColorSchemeProfileComboBox_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ColorSchemeProfileComboBox.SelectedIndexChanged
 
@@ -482,10 +481,8 @@ Public Class SettingsForm
 
     Private Sub BtnSave_Click(sender As Object, e As EventArgs) Handles BtnSave.Click
 
-        isSaved = True
-
         ' Colour and language are stored before the field checks, so they persist even when the
-        ' checks below stop the save.
+        ' checks below stop the save; they become the values that closing without Save restores.
         If ColorSchemeProfileComboBox.SelectedIndex > 0 Then
 
             AppSettings.SetColorsInAppConfig()
@@ -501,6 +498,13 @@ Public Class SettingsForm
             AppSettings.SetNewLanguage()
 
         End If
+
+        DefaultMainBackgrColor = AppSettings.MainBackgrColor
+        DefaultWorkPanelColor = AppSettings.WorkPanelColor
+        DefaultMainForeColor = AppSettings.MainForeColor
+        DefaultButtonBackColor = AppSettings.ButtonBackColor
+        DefaultButtonMouseOverBackColor = AppSettings.ButtonMouseOverBackColor
+        DefaultLangIndex = AppSettings.LanguageIndex
 
         ' Check if TextBox empty
 
@@ -588,6 +592,8 @@ Public Class SettingsForm
 
         ' Any failed check leaves the dialog open with the offending fields shown in pink.
         If BtnEnabled = True Then Exit Sub
+
+        isSaved = True
 
         ' Colour and language are not part of this comparison. They were already stored above.
         If DefaultTxtLocal = TxtLocal.Text _
@@ -766,8 +772,8 @@ Public Class SettingsForm
     End Sub
 
     ''' <summary>
-    ''' Runs on every close, including the Close calls in Save. Without Save it restores the
-    ''' language and colour snapshot and forces Cancel.
+    ''' Runs on every close, including the Close calls in Save. Unless a Save went through it
+    ''' restores the language and colour snapshot and forces Cancel.
     ''' </summary>
     Private Sub SettingsForm_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
 

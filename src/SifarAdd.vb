@@ -8,9 +8,9 @@ Public Class SifarAdd
     Public IsNew As Boolean
 
     ''' <summary>
-    ''' The article's position in SifarShow's list, which PromeniArt changes.
+    ''' The article's ID in the M-DB, which PromeniArt changes.
     ''' </summary>
-    Public Index As Integer
+    Public ID As Integer
 
     Public Tarifs As List(Of String) = New List(Of String)
     Public Barcode As String = ""
@@ -65,7 +65,7 @@ Public Class SifarAdd
             Exit Sub
         End If
 
-        Par.PromeniArt(Index, TxtBarcode.Text, TxtNaziv.Text, TxtJmere.Text, Cena, CmbLabels.Text, TxtOpis.Text, IsNew)
+        Par.PromeniArt(ID, TxtBarcode.Text, TxtNaziv.Text, TxtJmere.Text, Cena, CmbLabels.Text, TxtOpis.Text, IsNew)
         Close()
 
     End Sub

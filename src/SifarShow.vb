@@ -30,9 +30,13 @@ Public Class SifarShow
 
     Private Sub TxtPoSifra_TextChanged(sender As Object, e As EventArgs) Handles TxtPoSifra.TextChanged
         Try
-            ' CInt throws on empty or non-numeric text and the exception is swallowed. Clearing
-            ' the box therefore leaves the last result showing instead of reloading all rows.
-            Me.SifarTableAdapter.PoSifra(Me.MidlDatabaseDataSet.Sifar, CInt(Me.TxtPoSifra.Text))
+            ' An empty box shows all rows again. CInt throws on non-numeric text (a paste) and the
+            ' exception is swallowed.
+            If Me.TxtPoSifra.Text = "" Then
+                Me.SifarTableAdapter.Fill(Me.MidlDatabaseDataSet.Sifar)
+            Else
+                Me.SifarTableAdapter.PoSifra(Me.MidlDatabaseDataSet.Sifar, CInt(Me.TxtPoSifra.Text))
+            End If
         Catch ex As Exception
 
         End Try
@@ -73,10 +77,10 @@ Public Class SifarShow
             SifarTableAdapter.Update(MidlDatabaseDataSet.Sifar)
             SifarBindingSource.ResetBindings(False)
         Else
-            ' Here id is a position in the binding source's current list, not the ID column.
-            ' SifarAdd is shown modelessly, so a search typed meanwhile refills the table and can
-            ' move the row at that position.
-            Dim drv As DataRowView = CType(SifarBindingSource(id), DataRowView)
+            ' Here id is the article's ID column. SifarAdd is shown modelessly, so a search typed
+            ' meanwhile may have refilled the table without the article; then all rows are read again.
+            If SifarBindingSource.Find("ID", id) < 0 Then SifarTableAdapter.Fill(MidlDatabaseDataSet.Sifar)
+            Dim drv As DataRowView = CType(SifarBindingSource(SifarBindingSource.Find("ID", id)), DataRowView)
             drv(1) = Gtin
             drv(2) = Naziv
             drv(3) = Jmere
@@ -131,10 +135,10 @@ Public Class SifarShow
             Dim prom As New SifarAdd
             prom.Par = Me
             prom.IsNew = False
-            ' The list position is what PromeniArt later indexes with, so it must stay valid while
-            ' the edit window is open.
-            Dim pos As Integer = SifarBindingSource.IndexOf(SifarBindingSource.Current)
-            prom.Index = pos
+            ' The article's ID is what PromeniArt later looks the row up by, since a search while
+            ' the edit window is open can move the row in the list.
+            Dim id As Integer = SifarBindingSource.Current(0)
+            prom.ID = id
             ' DBNull fields are skipped so SifarAdd keeps its own defaults, since assigning DBNull
             ' to a typed property would throw.
             If Not IsDBNull(SifarBindingSource.Current(1)) Then prom.Barcode = SifarBindingSource.Current(1)
@@ -365,14 +369,14 @@ Public Class SifarShow
                 Try
                     If splitter(3).Contains(".") Then splitter(3) = splitter(3).Replace(".", sep)
                     If splitter(3).Contains(",") Then splitter(3) = splitter(3).Replace(",", sep)
-                    ' If the price does not parse, the exception is swallowed and the row is
-                    ' stored with price 0.
+                    ' If the price does not parse, the user is told and the line is skipped.
                     jcena = CDbl(splitter(3))
                     ' Away-from-zero rounding gives 0.125 -> 0.13, where banker's rounding would
                     ' give 0.12.
                     jcena = Math.Round(jcena, 2, MidpointRounding.AwayFromZero)
                 Catch ex As Exception
-
+                    TransMessageBox.Show("Cena artikla " & naziv & " nije broj, artikal nije uvezen.", "Greška tokom uvoza", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    Continue For
                 End Try
                 Dim labels As String = splitter(4)
                 Dim opis As String = splitter(5)

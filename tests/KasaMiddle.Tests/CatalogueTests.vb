@@ -42,17 +42,19 @@ Public Class CatalogueTests
     End Sub
 
     <Test>
-    Public Sub PromenaShowsTheArticleAndStoresItsChange()
+    Public Sub PromenaShowsTheArticleAndStoresItsChangeEvenAfterASearch()
         AddArticles(Hleb, Mleko)
         Dim Catalogue As SifarShow = OpenCatalogue()
-        SelectRow(Catalogue, 1)
+        SelectRow(Catalogue, 0)
         Ui.Click(Catalogue, "BtnPromeni")
         Dim Change As SifarAdd = Ui.Opened(Of SifarAdd)()
-        Assert.AreEqual("Mleko", Ui.Find(Of TextBox)(Change, "TxtNaziv").Text)
-        Ui.Find(Of TextBox)(Change, "TxtNaziv").Text = "Mleko 2%"
+        Assert.AreEqual("Hleb", Ui.Find(Of TextBox)(Change, "TxtNaziv").Text)
+        ' The search puts Mleko alone where the edited article stood in the list.
+        Ui.Find(Of TextBox)(Catalogue, "TxtPoNaziv").Text = "Mleko"
+        Ui.Find(Of TextBox)(Change, "TxtNaziv").Text = "Hleb crni"
         Ui.Find(Of TextBox)(Change, "TxtJcena").Text = "99.9"
         Ui.Click(Change, "BtnSave")
-        Assert.AreEqual({Hleb, New Object() {"8600002", "Mleko 2%", "l", 99.9, "Đ", ""}}, Articles())
+        Assert.AreEqual({New Object() {"8600001", "Hleb crni", "kom", 99.9, "Đ", "beli"}, Mleko}, Articles())
     End Sub
 
     <Test>
