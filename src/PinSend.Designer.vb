@@ -24,8 +24,8 @@ Partial Class PinSend
     Private Sub InitializeComponent()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(PinSend))
         Me.PanelNaslov = New System.Windows.Forms.Panel()
-        Me.Label2 = New System.Windows.Forms.Label()
-        Me.Label1 = New System.Windows.Forms.Label()
+        Me.WarningLabel = New System.Windows.Forms.Label()
+        Me.TitleLabel = New System.Windows.Forms.Label()
         Me.PanelBtns = New System.Windows.Forms.Panel()
         Me.BtnCancel = New System.Windows.Forms.Button()
         Me.BtnOk = New System.Windows.Forms.Button()
@@ -37,34 +37,34 @@ Partial Class PinSend
         'PanelNaslov
         '
         Me.PanelNaslov.BackColor = System.Drawing.Color.Black
-        Me.PanelNaslov.Controls.Add(Me.Label2)
-        Me.PanelNaslov.Controls.Add(Me.Label1)
+        Me.PanelNaslov.Controls.Add(Me.WarningLabel)
+        Me.PanelNaslov.Controls.Add(Me.TitleLabel)
         Me.PanelNaslov.Dock = System.Windows.Forms.DockStyle.Top
         Me.PanelNaslov.Location = New System.Drawing.Point(0, 0)
         Me.PanelNaslov.Name = "PanelNaslov"
         Me.PanelNaslov.Size = New System.Drawing.Size(284, 68)
         Me.PanelNaslov.TabIndex = 0
         '
-        'Label2
+        'WarningLabel
         '
-        Me.Label2.AutoSize = True
-        Me.Label2.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label2.ForeColor = System.Drawing.Color.Red
-        Me.Label2.Location = New System.Drawing.Point(8, 36)
-        Me.Label2.Name = "Label2"
-        Me.Label2.Size = New System.Drawing.Size(271, 16)
-        Me.Label2.TabIndex = 0
-        Me.Label2.Text = "5 pogrešnih pokušaja će blokirati vašu karticu"
+        Me.WarningLabel.AutoSize = True
+        Me.WarningLabel.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.WarningLabel.ForeColor = System.Drawing.Color.Red
+        Me.WarningLabel.Location = New System.Drawing.Point(8, 36)
+        Me.WarningLabel.Name = "WarningLabel"
+        Me.WarningLabel.Size = New System.Drawing.Size(271, 16)
+        Me.WarningLabel.TabIndex = 0
+        Me.WarningLabel.Text = "5 pogrešnih pokušaja će blokirati vašu karticu"
         '
-        'Label1
+        'TitleLabel
         '
-        Me.Label1.AutoSize = True
-        Me.Label1.ForeColor = System.Drawing.Color.White
-        Me.Label1.Location = New System.Drawing.Point(68, 9)
-        Me.Label1.Name = "Label1"
-        Me.Label1.Size = New System.Drawing.Size(152, 27)
-        Me.Label1.TabIndex = 0
-        Me.Label1.Text = "Ukucajte PIN"
+        Me.TitleLabel.AutoSize = True
+        Me.TitleLabel.ForeColor = System.Drawing.Color.White
+        Me.TitleLabel.Location = New System.Drawing.Point(68, 9)
+        Me.TitleLabel.Name = "TitleLabel"
+        Me.TitleLabel.Size = New System.Drawing.Size(152, 27)
+        Me.TitleLabel.TabIndex = 0
+        Me.TitleLabel.Text = "Ukucajte PIN"
         '
         'PanelBtns
         '
@@ -158,8 +158,8 @@ Partial Class PinSend
     End Sub
 
     Friend WithEvents PanelNaslov As Panel
-    Friend WithEvents Label2 As Label
-    Friend WithEvents Label1 As Label
+    Friend WithEvents WarningLabel As Label
+    Friend WithEvents TitleLabel As Label
     Friend WithEvents PanelBtns As Panel
     Friend WithEvents BtnOk As Button
     Friend WithEvents TxtPin As TextBox

@@ -9,8 +9,8 @@ Public Class PinSend
         ' Enter only moves focus here. Enter is neither a digit nor backspace, so the check below
         ' still swallows it.
         If Asc(e.KeyChar) = 13 Then BtnOk.Focus()
-        Dim objAlphaPattern As New System.Text.RegularExpressions.Regex("[0-9]")
-        If (Not objAlphaPattern.Matches(e.KeyChar.ToString()).Count = 1) Then
+        Dim DigitPattern As New System.Text.RegularExpressions.Regex("[0-9]")
+        If (Not DigitPattern.Matches(e.KeyChar.ToString()).Count = 1) Then
 
             If Not (Asc(e.KeyChar) = 8) Then
                 e.Handled = True
@@ -20,8 +20,8 @@ Public Class PinSend
     Private Sub PinSend_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         SetColors()
         Text = TextConversion.Translate(Text)
-        Label1.Text = TextConversion.Translate(Label1.Text)
-        Label2.Text = TextConversion.Translate(Label2.Text)
+        TitleLabel.Text = TextConversion.Translate(TitleLabel.Text)
+        WarningLabel.Text = TextConversion.Translate(WarningLabel.Text)
         BtnOk.Text = TextConversion.Translate(BtnOk.Text)
         BtnCancel.Text = TextConversion.Translate(BtnCancel.Text)
         TxtPin.Focus()
