@@ -8,11 +8,11 @@ Public Class PinSend
     Private Sub TxtPin_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TxtPin.KeyPress
         ' Enter only moves focus here. Enter is neither a digit nor backspace, so the check below
         ' still swallows it.
-        If Asc(e.KeyChar) = 13 Then BtnOk.Focus()
+        If e.KeyChar = ControlChars.Cr Then BtnOk.Focus()
         Dim DigitPattern As New System.Text.RegularExpressions.Regex("[0-9]")
         If (Not DigitPattern.Matches(e.KeyChar.ToString()).Count = 1) Then
 
-            If Not (Asc(e.KeyChar) = 8) Then
+            If Not (e.KeyChar = ControlChars.Back) Then
                 e.Handled = True
             End If
         End If
@@ -62,26 +62,26 @@ Public Class PinSend
                 ' The count lives only as long as this form instance. A value above 4 means the
                 ' fifth wrong PIN.
                 If PinCounter > 4 Then
-                    TransMessageBox.Show("Pogrešili ste 5 puta PIN kod " + Chr(13) + Chr(10) + "Vaša kartica je blokirana. " + s, "Opomena", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    TransMessageBox.Show("Pogrešili ste 5 puta PIN kod " + vbCrLf + "Vaša kartica je blokirana. " + s, "Opomena", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     DialogResult = DialogResult.Abort
                     Me.Close()
                     Exit Sub
                 End If
 
-                TransMessageBox.Show("Pogrešan PIN " + Chr(13) + Chr(10) + " ukucan: " & PinCounter & " puta od 5", "Opomena", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                TransMessageBox.Show("Pogrešan PIN " + vbCrLf + " ukucan: " & PinCounter & " puta od 5", "Opomena", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 TxtPin.Text = ""
                 TxtPin.Focus()
 
             ElseIf Answer = "2110" Then 'Kartica je blokirana
-                TransMessageBox.Show("Vaša kartica je blokirana " + Chr(13) + Chr(10) + s, "Opomena", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                TransMessageBox.Show("Vaša kartica je blokirana " + vbCrLf + s, "Opomena", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 DialogResult = DialogResult.Abort
                 Me.Close()
             ElseIf Answer = "2210" Then
-                TransMessageBox.Show("Vaša kartica je napunjena, molim vas ispraznite je " + Chr(13) + Chr(10) + s, "Opomena", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                TransMessageBox.Show("Vaša kartica je napunjena, molim vas ispraznite je " + vbCrLf + s, "Opomena", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 DialogResult = DialogResult.Abort
                 Me.Close()
             ElseIf Answer = "2220" Then ' Komunikacija
-                TransMessageBox.Show("L-PFR ne može da komunicira sa bezbednostnim elementom " + Chr(13) + Chr(10) + s, "Opomena", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                TransMessageBox.Show("L-PFR ne može da komunicira sa bezbednostnim elementom " + vbCrLf + s, "Opomena", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 DialogResult = DialogResult.Abort
                 Me.Close()
             Else

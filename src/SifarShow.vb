@@ -94,11 +94,11 @@ Public Class SifarShow
     End Sub
 
     Private Sub TxtPoSifra_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TxtPoSifra.KeyPress
-        ' Only digits and backspace (code 8) get through, which keeps the CInt in the search
+        ' Only digits and backspace get through, which keeps the CInt in the search
         ' handler mostly from failing.
         Dim re As System.Text.RegularExpressions.Regex = New System.Text.RegularExpressions.Regex("[0-9]")
         'accept backspace
-        If Asc(e.KeyChar) = 8 Then
+        If e.KeyChar = ControlChars.Back Then
             Exit Sub
         End If
         If re.Matches(e.KeyChar.ToString).Count <> 1 Then
@@ -404,7 +404,7 @@ Public Class SifarShow
         Dim re As System.Text.RegularExpressions.Regex = New System.Text.RegularExpressions.Regex("[;@#$%&*/:]")
 
         'accept backspace
-        If Asc(e.KeyChar) = 8 Then
+        If e.KeyChar = ControlChars.Back Then
             Exit Sub
         End If
         If re.Matches(e.KeyChar.ToString).Count <> 1 Then
