@@ -508,7 +508,7 @@ Public Class SettingsForm
 
         ' Check if TextBox empty
 
-        Dim BtnEnabled = False
+        Dim HasInvalidField = False
 
         ' With V-PFR off, only the local address is required. With it on, all three V-PFR fields
         ' are required and the local address is not checked.
@@ -521,7 +521,7 @@ Public Class SettingsForm
             If TxtLocal.Text = "" Then
 
                 TxtLocal.BackColor = Color.Pink
-                BtnEnabled = True
+                HasInvalidField = True
 
             Else
 
@@ -534,7 +534,7 @@ Public Class SettingsForm
             If TxtVirtual.Text = "" Then
 
                 TxtVirtual.BackColor = Color.Pink
-                BtnEnabled = True
+                HasInvalidField = True
 
             Else
 
@@ -546,7 +546,7 @@ Public Class SettingsForm
             If TxtCert.Text = "" Then
 
                 TxtCert.BackColor = Color.Pink
-                BtnEnabled = True
+                HasInvalidField = True
 
             Else
 
@@ -557,7 +557,7 @@ Public Class SettingsForm
             If TxtPac.Text = "" Then
 
                 TxtPac.BackColor = Color.Pink
-                BtnEnabled = True
+                HasInvalidField = True
 
             Else
 
@@ -571,7 +571,7 @@ Public Class SettingsForm
         If TxtIn.Text = "" Or TxtIn.Text = TxtOut.Text Then
 
             TxtIn.BackColor = Color.Pink
-            BtnEnabled = True
+            HasInvalidField = True
 
         Else
 
@@ -582,7 +582,7 @@ Public Class SettingsForm
         If TxtOut.Text = "" Or TxtOut.Text = TxtIn.Text Then
 
             TxtOut.BackColor = Color.Pink
-            BtnEnabled = True
+            HasInvalidField = True
 
         Else
 
@@ -591,7 +591,7 @@ Public Class SettingsForm
         End If
 
         ' Any failed check leaves the dialog open with the offending fields shown in pink.
-        If BtnEnabled = True Then Exit Sub
+        If HasInvalidField = True Then Exit Sub
 
         isSaved = True
 
@@ -617,7 +617,7 @@ Public Class SettingsForm
 
             ' Hash of the database file before the write. The comparison after the write decides
             ' between OK and Abort.
-            Dim DatabaseFileBytes As Byte() = SecurityOperations.GetFileHash(AppSettings.EsirDbFileName)
+            Dim DatabaseFileHash As Byte() = SecurityOperations.GetFileHash(AppSettings.EsirDbFileName)
 
             ' Queried again rather than reusing the Load result. Only the first row is updated,
             ' matched by its Id.
@@ -716,7 +716,7 @@ Public Class SettingsForm
 
             End If
 
-            If DatabaseFileBytes.SequenceEqual(SecurityOperations.GetFileHash(AppSettings.EsirDbFileName)) Then
+            If DatabaseFileHash.SequenceEqual(SecurityOperations.GetFileHash(AppSettings.EsirDbFileName)) Then
 
                 ' M-DB nije promenjen (zaštita od zloupotrebe istog računa)
 
