@@ -137,8 +137,7 @@ Public Class SifarShow
             prom.IsNew = False
             ' The article's ID is what PromeniArt later looks the row up by, since a search while
             ' the edit window is open can move the row in the list.
-            Dim id As Integer = SifarBindingSource.Current(0)
-            prom.ID = id
+            prom.ID = SifarBindingSource.Current(0)
             ' DBNull fields are skipped so SifarAdd keeps its own defaults, since assigning DBNull
             ' to a typed property would throw.
             If Not IsDBNull(SifarBindingSource.Current(1)) Then prom.Barcode = SifarBindingSource.Current(1)
